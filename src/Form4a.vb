@@ -1,0 +1,64 @@
+Public Class Form4a
+    Private i6000 As Integer
+    Private Sub Form4a_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Text = "月の行事カレンダー"
+        Me.Top = 100 : Me.Left = 100
+        Me.Width = CInt(12000 * L6)
+        Me.Height = CInt(8550 * L7)
+        '
+        PictureBox1.Top = CInt(1050 * L7)
+        PictureBox1.Left = CInt(460 * L6)
+        PictureBox1.Height = CInt(6350 * L7)
+        PictureBox1.Width = CInt(10980 * L6)
+        '
+        Button1.Top = CInt(7500 * L7)
+        Button2.Top = CInt(7500 * L7)
+        Button1.Left = CInt(9000 * L6)
+        Button2.Left = CInt(10500 * L6)
+        Button1.Text = "戻る"
+        Button2.Text = "印刷"
+        Button2.Visible = False
+        Label1.Left = CInt(810 * L6)
+        Label1.Height = CInt(315 * L7)
+        Label1.Top = CInt(7750 * L7)
+        Label1.Width = CInt(7400 * L6)
+        Label3.Text = Str(i3m) & "月の行事カレンダー"
+        Label4.Text = "（" & C(5, i3m) & "）"
+        i6000 = 6000
+        ' ivscr is not a field of this form, so a shift left by another screen is cleared here.
+        ivscr = 0
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        f2.Show()
+        ' A disposed form cannot be shown again; returning here needs a new Form4a.
+        Me.Dispose()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        ' The timer stays enabled, so exe1 runs again every 100 seconds.
+        Timer1.Interval = 100000               ' タイマーキャンセル
+        exe1()                                 ' イベントプロシージャーの実行
+    End Sub
+
+    Private Sub Form4a_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+        Timer1.Interval = 1                ' タイマーを起動
+        Timer1.Enabled = True
+    End Sub
+
+    Private Sub PictureBox1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.DoubleClick
+        If ivscr = 0 Then
+            ' With L7 = 1 this is -6000, a much longer shift than the sign calendar's 1425; a
+            ' second double-click returns to 0.
+            ivscr = CType(-i6000 * L7, Short)    '  表示の上下変更
+        Else
+            ivscr = 0                    '  画面を0位置に
+        End If
+        Timer1.Interval = 1                ' タイマーを起動
+        Timer1.Enabled = True
+    End Sub
+
+End Class

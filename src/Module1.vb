@@ -10,6 +10,7 @@ Module Module1
     Public i2m(2, 12) As Short
     Public cc1(2, 12, 75, 4) As String
     Public cc2(83) As String
+    Public cc3(50) As String
     Public a As String
     Public aa As String
     Public L6, L7 As Single

@@ -26,11 +26,10 @@ Module Hyouji
             ' 年の早見: 月は右から左へ (m 月は 13 - m 列)
             waku(13, 5, 1400, 800, 380)
             Dim mi() As String = Split("　 節入日 節入時刻 月の干支 １日の干支")
-            For m As Integer = 1 To 12
-                gr2(0, 13 - m, m & "月")
-                For i As Integer = 1 To 4
-                    gr2(i, 0, mi(i))
-                    gr2(i, 13 - m, C(i, m))
+            For i As Integer = 0 To 4
+                gr2(i, 0, mi(i))
+                For m As Integer = 1 To 12
+                    gr2(i, 13 - m, IIf(i = 0, m & "月", C(i, m)))
                 Next
             Next
         ElseIf TypeOf f Is Form4 Then
@@ -48,12 +47,11 @@ Module Hyouji
             Dim kind As Integer = IIf(TypeOf f Is Form4a, 2, 1)
             Dim nx(31) As Integer
             waku(32, 12, 900, 325, 240, 240, 1440, 1150)
+            Dim mi() As String = Split("日 曜日 祝日 " & IIf(kind = 2, "行事", "祭り"))
             For r As Integer = 0 To 3
-                gr2(r, 0, Split("日 曜日 祝日 " & IIf(kind = 2, "行事", "祭り"))(r))
-            Next
-            For d As Integer = 1 To 31
-                For r As Integer = 0 To 2
-                    gr2V(r, 32 - d, cc(i3m, d, r + 1))
+                gr2(r, 0, mi(r))
+                For d As Integer = 1 To 31
+                    If r < 3 Then gr2V(r, 32 - d, cc(i3m, d, r + 1))
                 Next
             Next
             For k As Integer = 1 To i2m(kind, i3m)

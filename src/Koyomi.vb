@@ -92,9 +92,14 @@ Module Koyomi
         Return kanshi(2 * (md(yy - 4, 10) Mod 5) + 2 + k, k + 2)
     End Function
 
-    ''' <summary>日本時 x の節月 (0 = 寅月、立春から)</summary>
-    Function setsugetsu(ByVal x As Double) As Integer
-        Return Int(md(koukei(x) - 315, 360) / 30)
+    ''' <summary>太陽黄経 kou の時の節月 (0 = 寅月、立春から)</summary>
+    Function setsugetsu(ByVal kou As Double) As Integer
+        Return Int(md(kou - 315, 360) / 30)
+    End Function
+
+    ''' <summary>干支の番号 ds (0 = 甲子) の日の天中殺の二つの支 (その旬に無い支)</summary>
+    Function tenchuu(ByVal ds As Integer) As String
+        Return Mid(shi, md(10 - 2 * (ds \ 10), 12) + 1, 2)
     End Function
 
     ''' <summary>年 y の C(1..5, m)、i1m(m) と毎日の cc(m, d, 1..18) を計算する</summary>
@@ -175,7 +180,7 @@ Module Koyomi
                 Next
                 If d > i1m(m) Then cc(m, d, 17) = "0" : Continue For
                 Dim n As Integer = jdn(y, m, d), i As Integer = n - n0 + 60
-                Dim sk As Integer = Int(md(ko(i) - 315, 360) / 30)     ' 節月、節入りの日から変わる
+                Dim sk As Integer = setsugetsu(ko(i))     ' 節月、節入りの日から変わる
                 Dim ny As Integer = IIf(m <= 2 And sk >= 10, y - 1, y)   ' 立春から始まる年
                 Dim db As Integer = (n + 49) Mod 12, ds As Integer = (n + 49) Mod 60
                 cc(m, d, 1) = d
@@ -191,7 +196,7 @@ Module Koyomi
                 cc(m, d, 12) = kanshi(ny - 4, ny - 4)
                 If Int(ko(i) / 15) <> Int(ko(i - 1) / 15) Then cc(m, d, 13) = Mid(sekki24, Int(ko(i) / 15) * 2 + 1, 2)
                 cc(m, d, 14) = hoshi(tsukisei(ny, sk))
-                cc(m, d, 15) = Mid(shi, md(10 - 2 * (ds \ 10), 12) + 1, 2)
+                cc(m, d, 15) = tenchuu(ds)
                 cc(m, d, 16) = hol(i) & ""
                 cc(m, d, 17) = julian(n)
                 ' 選日: 天赦日、一粒万倍日、不成就日、三隣亡の最初に当たるもの

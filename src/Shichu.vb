@@ -35,12 +35,12 @@ Module Shichu
     ''' <summary>y 年 m 月 d 日 h 時 mi 分 (h が "" なら時柱なし、12 時とする) 生まれの na の命式を tmp.F10 に書く</summary>
     Sub meishiki(ByVal y As Integer, ByVal m As Integer, ByVal d As Integer, ByVal h As String, ByVal mi As String, ByVal na As String)
         ' 年と月は立春・節入りの時刻で変わる
-        Dim sk As Integer = setsugetsu(jdn(y, m, d) - 0.5 + (IIf(h = "", 12, Val(h)) * 60 + Val(mi)) / 1440)
+        Dim sk As Integer = setsugetsu(koukei(jdn(y, m, d) - 0.5 + (IIf(h = "", 12, Val(h)) * 60 + Val(mi)) / 1440))
         Dim ny As Integer = IIf(m <= 2 And sk >= 10, y - 1, y), n As Integer = jdn(y, m, d) + 49
         Dim hb As Integer = (Val(h) + 1) \ 2 Mod 12
         Dim p() As String = {"", kanshi(ny - 4, ny - 4), tsukikanshi(ny, sk), kanshi(n, n), kanshi(2 * (n Mod 10 Mod 5) + hb, hb)}
         Dim ds As Integer = n Mod 10, db As Integer = n Mod 12
-        Dim tc As String = Mid(shi, md(10 - 2 * ((n Mod 60) \ 10), 12) + 1, 2)
+        Dim tc As String = tenchuu(n Mod 60)
         Dim su(4) As Integer
         FileOpen(10, aa + "\tmp.F10", OpenMode.Output)
         PrintLine(10, "作成日 " & Format(Now, "yyyy/MM/dd"))

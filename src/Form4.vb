@@ -103,6 +103,7 @@ Public Class Form4
         Label2.Top = CInt(7500 * L7)
         Label2.Width = CInt(7800 * L6)
         Label2.Text = "◆　日、祝日、九星、２８宿、１２直、六曜、２４節気、四季をクリックして下さい詳細表示します。"
+        Label3.Height = CInt(360 * L7)
         Label3.Text = Str(i3m) & "月の干支早見カレンダー"
         Label4.Text = "（" & C(5, i3m) & "）"
         i1425 = 1425

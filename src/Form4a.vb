@@ -22,6 +22,7 @@ Public Class Form4a
         Label1.Height = CInt(315 * L7)
         Label1.Top = CInt(7750 * L7)
         Label1.Width = CInt(7400 * L6)
+        Label3.Height = CInt(360 * L7)
         Label3.Text = Str(i3m) & "月の行事カレンダー"
         Label4.Text = "（" & C(5, i3m) & "）"
         i6000 = 6000

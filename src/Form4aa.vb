@@ -34,6 +34,7 @@ Public Class Form4aa
         Label2.Width = 7400 * L6
         Label2.Text = "◆　表内の祭りをクリックすれば、詳細表示します。"
 
+        Label3.Height = 360 * L7
         Label3.Text = Str(i3m) + "月の祭りカレンダー"
 
         Label4.Text = "（" + C(5, i3m) + "）"

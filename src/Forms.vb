@@ -86,6 +86,6 @@ Public Class Forms
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        End
+        Me.Close()
     End Sub
 End Class

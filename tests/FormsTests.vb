@@ -53,6 +53,13 @@ Public Class FormsTests
     End Sub
 
     <Fact>
+    Public Sub EndClosesTheMainWindow()
+        Main.Button5.PerformClick()
+        Pump()
+        Assert.True(Main.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub WrongInputGivesAMessageAndOpensNothing()
         For Each y As String In {"abc", "1899", "2101"}
             Main.TextBox1.Text = y

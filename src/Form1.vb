@@ -20,7 +20,7 @@ Public Class Form1
             If k1 = 3 Then Label5.Text = "自分自身の運命"
             If k1 = 4 Then Label5.Text = "子孫と自分の晩年期の運命"
         ElseIf l1 = 1 Then
-        ElseIf l1 > 1 And l1 < 10 Then
+        ElseIf l1 > 1 And l1 < 11 Then
             kise()
             Label5.Text = Mid(hika2, 4)
         ElseIf l1 = 11 Then

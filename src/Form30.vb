@@ -2,7 +2,7 @@ Public Class Form30
     Dim a2(50, 7) As String
     Private Sub Form30_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Any read error, including a missing file or one shorter than 350 lines, jumps to L0,
-        ' which rewrites the file with blank records.
+        ' which writes blank records only where the file is missing or empty.
         On Error GoTo L0
         ' This runs on every activation, so records are reloaded from the file whenever the form
         ' regains focus.
@@ -24,6 +24,8 @@ Public Class Form30
 
 L0:
         FileClose(60)
+        ' Error 53 is a missing file; a file that can't be read whole keeps its records.
+        If Err.Number <> 0 And Err.Number <> 53 Then GoTo L1
         FileOpen(60, aa + "shichu.f60", OpenMode.Output)
         For i = 1 To 50
             For j = 0 To 6
@@ -33,6 +35,7 @@ L0:
             Next j
         Next i
         FileClose(60)
+L1:
         ComboBox5.Text = 0
 
     End Sub
@@ -83,7 +86,7 @@ L0:
             ComboBox1.Items.Add(LTrim(Str(i)))
         Next i
 
-        For i = 1 To 9
+        For i = 0 To 9
             ComboBox2.Items.Add("0" + LTrim(Str(i)))
         Next i
         For i = 10 To 23
@@ -93,7 +96,7 @@ L0:
         For i = 0 To 9
             ComboBox3.Items.Add("0" + LTrim(Str(i)))
         Next i
-        For i = 10 To 60
+        For i = 10 To 59
             ComboBox3.Items.Add(LTrim(Str(i)))
         Next i
 

@@ -54,6 +54,8 @@ Public Class Form4aa
         y = heightm(ng) - y + ivscr
         ' gr3 can change i3m, so it is saved and restored to keep the current month.
         isu = i3m
+        ' gr3 leaves k1 as it was for a point outside the rows.
+        k1 = 0
         Call gr3(x, y, k1, l1)
         i3m = isu
 

@@ -8,7 +8,7 @@ Public Class Forms
         For i = 0 To 59
             If i >= 1 And i <= 12 Then ComboBox1.Items.Add(Format(i, "00"))
             If i >= 1 And i <= 31 Then ComboBox2.Items.Add(Format(i, "00"))
-            If i >= 1 And i <= 23 Then ComboBox3.Items.Add(Format(i, "00"))
+            If i <= 23 Then ComboBox3.Items.Add(Format(i, "00"))
             ComboBox4.Items.Add(Format(i, "00"))
         Next i
         ComboBox1.Text = "01" : ComboBox2.Text = "01"

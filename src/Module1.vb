@@ -71,6 +71,7 @@ Module Module1
         Catch Exp As Exception
             MsgBox("gr1　error")
         End Try
+        pen1.Dispose() : sb.Dispose()
     End Sub
     Sub gr2(ByRef i3 As Short, ByRef j3 As Short, ByRef a As String)
         Dim sb As New SolidBrush(Color.Blue)
@@ -83,6 +84,7 @@ Module Module1
             MsgBox("row(" + Str(j3) + "),col(" + Str(ng - 1) + ")が不良")
             End
         End Try
+        sb.Dispose() : myFont.Dispose()
     End Sub
     ''' <summary>
     ''' Writes a down a cell one character per line, 200*L7 apart.
@@ -120,6 +122,7 @@ continue0:
             MsgBox("row(" + Str(j3) + "),col(" + Str(ng - 1) + ")が不良")
             End
         End Try
+        sb.Dispose() : myFont.Dispose()
     End Sub
     Sub gr2h(ByRef i3 As Short, ByRef j3 As Short, ByRef a As String)
         Dim sb As New SolidBrush(Color.Blue)
@@ -149,6 +152,7 @@ continue0:
             MsgBox("row(" + Str(j3) + "),col(" + Str(ng - 1) + ")が不良")
             End
         End Try
+        sb.Dispose() : myFont.Dispose()
     End Sub
     ''' <summary>
     ''' Columns are counted from the right: with mg = 5, X between widthm(1) and widthm(2) gives i3m

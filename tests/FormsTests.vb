@@ -29,6 +29,16 @@ Public Class FormsTests
     End Sub
 
     <Fact>
+    Public Sub ShortRecordsFileIsKept()
+        Dim lines() As String = {"1990", "05", "17", "08", "30", "山田花子", "妹", "2000", "12"}
+        File.WriteAllLines(aa & "shichu.f60", lines)
+        Dim f30 As Form30 = Records()
+        Assert.Equal(lines, File.ReadAllLines(aa & "shichu.f60"))
+        f30.ComboBox5.SelectedIndex = 0
+        Assert.Equal("山田花子", f30.TextBox5.Text)
+    End Sub
+
+    <Fact>
     Public Sub ReturnPutsTheBirthIntoTheMainWindow()
         Dim f30 As Form30 = Records()
         f30.TextBox0.Text = "2000" : f30.ComboBox0.Text = "12" : f30.ComboBox1.Text = "31"

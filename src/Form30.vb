@@ -136,7 +136,7 @@ L1:
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' Val gives 0 for non-numeric text, so only record numbers 1 to 50 are stored.
-        i1 = Trim(Val(ComboBox5.Text))
+        i1 = Val(ComboBox5.Text)
         If i1 > 0 And i1 < 51 Then
             a2(i1, 0) = TextBox0.Text
             a2(i1, 1) = ComboBox0.Text
@@ -162,7 +162,7 @@ L1:
     End Sub
 
     Private Sub ComboBox5_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox5.SelectedIndexChanged
-        i1 = Trim(Val(ComboBox5.Text))
+        i1 = Val(ComboBox5.Text)
         If i1 > 0 And i1 < 51 Then
             TextBox0.Text = a2(i1, 0)
             ComboBox0.Text = a2(i1, 1)

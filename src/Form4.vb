@@ -7,15 +7,15 @@ Public Class Form4
     Private i1425 As Integer
     Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
         Label1.Text = " "
-        Dim g1 As Single = CType(e.X, Single)
-        Dim h1 As Single = CType(e.Y, Single)
+        Dim x As Single = e.X
+        Dim y As Single = e.Y
         ' Y is flipped against heightm(ng) and shifted by ivscr, so clicks map to the same cells
         ' after a double-click scroll.
-        h1 = heightm(ng) - h1 + ivscr  '上下反転させている
+        y = heightm(ng) - y + ivscr  '上下反転させている
         ' i3m reaches gr3 through isu and is read back, so a month gr3 leaves in isu is used
         ' below.
         isu = i3m
-        gr3(g1, h1, k1, l1)           ' K1=選択された項目の行番号,Ｌ1=選択された項目の列番号
+        gr3(x, y, k1, l1)           ' K1=選択された項目の行番号,Ｌ1=選択された項目の列番号
         i3m = isu
         ' Columns run backwards: l1 = 1 reads entry 31, l1 = 31 reads entry 1.
         hika1 = cc(i3m, 32 - l1, k1 + 1)      ' 選択した項目を表す２文字を得る
@@ -63,7 +63,7 @@ Public Class Form4
     ''' </summary>
     Sub kise()                           ' 配列要素を探す
             hika2 = " "
-            For i = CType(itab1, Short) To CType(itab2, Short)    ' 六曜などは表ごとに項目の範囲が決まっているので、それを設定する
+            For i = itab1 To itab2    ' 六曜などは表ごとに項目の範囲が決まっているので、それを設定する
                 If InStr(Mid(cc2(i), 1, 2), hika1) > 0 Then
                     hika2 = cc2(i) : Exit For
                 End If
@@ -128,7 +128,7 @@ Public Class Form4
     Private Sub PictureBox1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.DoubleClick
         If ivscr = 0 Then
             ' With L7 = 1 this is -1425; a second double-click returns to 0.
-            ivscr = CType(-i1425 * L7, Short)    '  表示の上下変更
+            ivscr = -i1425 * L7    '  表示の上下変更
         Else
             ivscr = 0                    '  画面を0位置に
         End If

@@ -54,7 +54,7 @@ Public Class Form4a
         If ivscr = 0 Then
             ' With L7 = 1 this is -6000, a much longer shift than the sign calendar's 1425; a
             ' second double-click returns to 0.
-            ivscr = CType(-i6000 * L7, Short)    '  表示の上下変更
+            ivscr = -i6000 * L7    '  表示の上下変更
         Else
             ivscr = 0                    '  画面を0位置に
         End If

@@ -78,7 +78,7 @@ Module Module1
         Dim myFont As New System.Drawing.Font("MS 明朝", 9)
         Try
             ' Text starts 60*L6 right of the column line and 40*L7 below the row's top.
-            g.DrawString(CStr(a), myFont, sb, widthm(j3) + 60 * L6, heightm(ng) - heightm(ng - i3) + 40 * L7)
+            g.DrawString(a, myFont, sb, widthm(j3) + 60 * L6, heightm(ng) - heightm(ng - i3) + 40 * L7)
         Catch Exp As Exception
             ' End stops the whole application, not just this drawing.
             MsgBox("row(" + Str(j3) + "),col(" + Str(ng - 1) + ")が不良")
@@ -115,7 +115,7 @@ Module Module1
                 End If
                 i2 = i2 + 1
                 j2 = heightm(ng) - heightm(ng - i3) + 200 * (i2 - 1) * L7   ' 2.5*80+150
-                g.DrawString(CStr(aa), myFont, sb, widthm(j3) + 60 * L6, j2)
+                g.DrawString(aa, myFont, sb, widthm(j3) + 60 * L6, j2)
 continue0:
             Next
         Catch Exp As Exception
@@ -146,7 +146,7 @@ continue0:
                 End If
                 i2 = i2 + 1
                 j2 = heightm(ng) - heightm(ng - i3) + (220 * (i2 - 1) + 1) * L7   ' 2.5*80+150
-                g.DrawString(CStr(aa), myFont, sb, widthm(j3) + 60 * L6, j2)
+                g.DrawString(aa, myFont, sb, widthm(j3) + 60 * L6, j2)
             Next
         Catch Exp As Exception
             MsgBox("row(" + Str(j3) + "),col(" + Str(ng - 1) + ")が不良")

@@ -60,9 +60,7 @@ Public Class Form4aa
         i3m = isu
 
         If k1 >= 3 And k1 <= 11 Then
-            Dim j2 As Short
-            j2 = i2m(1, i3m)
-            For k = 1 To j2
+            For k = 1 To i2m(1, i3m)
                 ' Rows count from the other end: l1 = 31 matches a field value of 1.
                 If 32 - l1 = Val(cc1(1, i3m, k, 2)) Then
                     Label1.Text = cc1(1, i3m, k, 4)

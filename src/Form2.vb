@@ -92,26 +92,26 @@ label13:
         Dim y As Integer = Val(fs.TextBox1.Text)
         Me.Text = "干支早見カレンダー"
         Me.Top = 100 : Me.Left = 100
-        Me.Width = CInt(12000 * L6)
-        Me.Height = CInt(8550 * L7)
-        PictureBox1.Top = CInt(2250 * L7)
-        PictureBox1.Left = CInt(240 * L6)
-        PictureBox1.Height = CInt(1950 * L7)
-        PictureBox1.Width = CInt(11000 * L6)
+        Me.Width = 12000 * L6
+        Me.Height = 8550 * L7
+        PictureBox1.Top = 2250 * L7
+        PictureBox1.Left = 240 * L6
+        PictureBox1.Height = 1950 * L7
+        PictureBox1.Width = 11000 * L6
         ' PictureBox2 shows the star that kyuusei picks; 3 to 11 only hold the star images.
         For Each p As PictureBox In New PictureBox() {PictureBox2, PictureBox3, PictureBox4, PictureBox5, PictureBox6, PictureBox7, PictureBox8, PictureBox9, PictureBox10, PictureBox11}
             p.Visible = False
         Next
         j3 = 0
-        Button1.Top = CInt(7500 * L7)
-        Button2.Top = CInt(7500 * L7)
-        Button1.Left = CInt(9000 * L6)
-        Button2.Left = CInt(10500 * L6)
+        Button1.Top = 7500 * L7
+        Button2.Top = 7500 * L7
+        Button1.Left = 9000 * L6
+        Button2.Left = 10500 * L6
         Button1.Text = "戻る"
         Button2.Text = "印刷"
         Button2.Visible = False
         Label1.Text = "干支早見カレンダー"
-        Label1.Height = CInt(360 * L7)
+        Label1.Height = 360 * L7
         Label2.Text = y & "年　" & kanshi(y - 4, y - 4) & "　" & hoshi(nensei(y))
         Label3.Text = ""
         Label4.Text = "◆　見出しや月の欄をクリックして下さい。"

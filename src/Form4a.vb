@@ -3,26 +3,26 @@ Public Class Form4a
     Private Sub Form4a_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = "月の行事カレンダー"
         Me.Top = 100 : Me.Left = 100
-        Me.Width = CInt(12000 * L6)
-        Me.Height = CInt(8550 * L7)
+        Me.Width = 12000 * L6
+        Me.Height = 8550 * L7
         '
-        PictureBox1.Top = CInt(1050 * L7)
-        PictureBox1.Left = CInt(460 * L6)
-        PictureBox1.Height = CInt(6350 * L7)
-        PictureBox1.Width = CInt(10980 * L6)
+        PictureBox1.Top = 1050 * L7
+        PictureBox1.Left = 460 * L6
+        PictureBox1.Height = 6350 * L7
+        PictureBox1.Width = 10980 * L6
         '
-        Button1.Top = CInt(7500 * L7)
-        Button2.Top = CInt(7500 * L7)
-        Button1.Left = CInt(9000 * L6)
-        Button2.Left = CInt(10500 * L6)
+        Button1.Top = 7500 * L7
+        Button2.Top = 7500 * L7
+        Button1.Left = 9000 * L6
+        Button2.Left = 10500 * L6
         Button1.Text = "戻る"
         Button2.Text = "印刷"
         Button2.Visible = False
-        Label1.Left = CInt(810 * L6)
-        Label1.Height = CInt(315 * L7)
-        Label1.Top = CInt(7750 * L7)
-        Label1.Width = CInt(7400 * L6)
-        Label3.Height = CInt(360 * L7)
+        Label1.Left = 810 * L6
+        Label1.Height = 315 * L7
+        Label1.Top = 7750 * L7
+        Label1.Width = 7400 * L6
+        Label3.Height = 360 * L7
         Label3.Text = Str(i3m) & "月の行事カレンダー"
         Label4.Text = "（" & C(5, i3m) & "）"
         i6000 = 6000

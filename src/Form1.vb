@@ -57,6 +57,7 @@ Public Class Form1
         PictureBox1.Left = 130 * L6
         PictureBox1.Height = 2100 * L7
         PictureBox1.Width = 11600 * L6
+        Label5.Top = 3600 * L7
 
         Try
             ' File layout: five header lines, then 44 cell lines (4 pillars × 11), then free text.

@@ -25,6 +25,7 @@ Public Class ChartTests
         Assert.Equal("姓名　山田太郎", f1.Label7.Text)
         Assert.StartsWith("日主 戊土：", f1.Label3.Text)
         Assert.False(f1.Label4.Visible)
+        Assert.False(f1.Label5.Bounds.IntersectsWith(f1.PictureBox1.Bounds))
         Press(f1.PictureBox1, 3, 11)
         Assert.StartsWith("干支の不調和により子丑の年は", f1.Label5.Text)
         Press(f1.PictureBox1, 1, 3)
